@@ -17,15 +17,13 @@ Public Class MainForm
 
     Private Sub ConnectBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConnectBtn.Click
         'Variables
-        Dim gType As System.Type
 
         Try
             Cursor.Current = Cursors.WaitCursor
 
-            ' This needs the GroupWise admin COM component registered. Without it gType is
-            ' Nothing, CreateInstance throws, and the catch shows the error.
-            gType = System.Type.GetTypeFromProgID("NovellGroupWareAdmin")
-            gSystem = CType(Activator.CreateInstance(gType), AdminTypeLibrary.System)
+            ' This needs the GroupWise admin COM component registered. Without it CreateObject
+            ' throws, and the catch shows the error.
+            gSystem = CreateObject("NovellGroupWareAdmin")
 
             Call gSystem.Connect(DomainTextBox.Text) 'specific domain to connect to
             gDomain = gSystem.ConnectedDomain        'point global domain variable to the connected domain
@@ -65,7 +63,7 @@ Public Class MainForm
         'Create Notification Window
         ImportForm = New ImportForm(Me)
 
-        If (gSystem Is Nothing) Then
+        If Not (blnConnectFlag) Then
             MessageBox.Show("Please Connect to a GroupWise Domain First", "Nickname Import Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             If (NicknameData.Count = 0) Then
