@@ -6,10 +6,7 @@ Public Class MainFormTests
 
     Public Sub New()
         'Each test starts as a first run: no stored settings, not connected, no data
-        Try
-            DeleteSetting("GWNI")
-        Catch ex As ArgumentException
-        End Try
+        ClearSettings()
         blnConnectFlag = False
         NicknameData.Clear()
         Directory.CreateDirectory(folder)
@@ -20,7 +17,15 @@ Public Class MainFormTests
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
             open.Close()
         Next
+        ClearSettings()
         Directory.Delete(folder, True)
+    End Sub
+
+    Private Shared Sub ClearSettings()
+        Try
+            DeleteSetting("GWNI")
+        Catch ex As ArgumentException
+        End Try
     End Sub
 
     Private Function ImportFile(ByVal ParamArray lines As String()) As String
