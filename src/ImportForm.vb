@@ -13,7 +13,11 @@ Public Class ImportForm
     End Sub
 
     Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
-        callingForm.Enabled = True
         Me.Close()
+    End Sub
+
+    'However the window closes, the main form can be used again
+    Private Sub ImportForm_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        callingForm.Enabled = True
     End Sub
 End Class

@@ -81,8 +81,15 @@ Public Class MainForm
 
                 'Set up logging file
                 If LogEnableCheckBox.Checked Then
-                    ' This overwrites any existing file at that path on each run.
-                    FileObj = New StreamWriter(LogFileTextBox.Text)
+                    ' This overwrites any existing file at that path on each run. A log that can't
+                    ' be opened stops the import before any nickname is added.
+                    Try
+                        FileObj = New StreamWriter(LogFileTextBox.Text)
+                    Catch ex As Exception
+                        MessageBox.Show(ex.Message, "Nickname Import Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        ImportForm.Close()
+                        Exit Sub
+                    End Try
                 End If
 
                 ' Each entry has its own Try, so a failed lookup or add is counted and reported,

@@ -162,4 +162,25 @@ Public Class MainFormTests
         Assert.True(form.Enabled)
         Assert.Empty(Application.OpenForms.OfType(Of ImportForm))
     End Sub
+
+    <Fact>
+    Public Sub NicknameWithUnwritableLogShowsErrorAndGivesWindowBack()
+        ConnectAndLoad("jsmith,js")
+        form.LogFileTextBox.Text = Path.Combine(folder, "nodir", "log.txt")
+        form.LogEnableCheckBox.Checked = True
+
+        Assert.Equal("Nickname Import Error", BoxCaption(AddressOf form.NicknameButton.PerformClick))
+        Assert.True(form.Enabled)
+        Assert.Empty(Application.OpenForms.OfType(Of ImportForm))
+        Assert.False(File.Exists(Path.Combine(folder, "nicknames.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub ClosingProgressWindowGivesMainWindowBack()
+        ConnectAndLoad("jsmith,js")
+        form.NicknameButton.PerformClick()
+
+        Application.OpenForms.OfType(Of ImportForm).Single().Close()
+        Assert.True(form.Enabled)
+    End Sub
 End Class
