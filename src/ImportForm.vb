@@ -8,7 +8,7 @@ Public Class ImportForm
         'This call is required by the Windows Form Designer.
         InitializeComponent()
 
-        'Keep the main form: the import disables it, and OK gives it back
+        'Keep the main form: the import disables it, and closing this window gives it back
         callingForm = caller
     End Sub
 
