@@ -52,9 +52,7 @@ Public Class MainForm
         Dim vErrCtr As Integer
         Dim FileObj As StreamWriter
         Dim ImportForm As ImportForm
-        Dim ImportBtn As System.Windows.Forms.Button
         Dim myUser As User
-        Dim Nicknames As Nicknames
         Dim NicknameEnumerator As System.Collections.IEnumerator
 
         'Method
@@ -149,8 +147,7 @@ Public Class MainForm
                 'Change Notification Caption and make button enabled
                 ImportForm.Text = "Import Complete"
                 ' The OK button becomes usable only after every entry has been processed.
-                ImportBtn = CType(ImportForm.OkButton, Button)
-                ImportBtn.Enabled = True
+                ImportForm.OkButton.Enabled = True
             End If
         End If
     End Sub
